@@ -331,7 +331,7 @@ Partial Class frmOptions
         '
         Me.cmbInterval1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbInterval1.FormattingEnabled = True
-        Me.cmbInterval1.Items.AddRange(New Object() {"5", "10", "15", "20", "25", "30", "35", "40", "45", "50", "55", "60", "1'15""", "1'30""", "1'45""", "2'", "2'15""", "2'30""", "2'45""", "3'", "3'15""", "3'30""", "3'45""", "5'", "5'15""", "5'30""", "5'45""", "5'"})
+        Me.cmbInterval1.Items.AddRange(New Object() {"5", "10", "15", "20", "25", "30", "35", "40", "45", "50", "55", "60", "1'15""", "1'30""", "1'45""", "2'", "2'15""", "2'30""", "2'45""", "3'", "3'15""", "3'30""", "3'45""", "4'", "4'15""", "4'30""", "4'45""", "5'"})
         Me.cmbInterval1.Location = New System.Drawing.Point(112, 83)
         Me.cmbInterval1.Name = "cmbInterval1"
         Me.cmbInterval1.Size = New System.Drawing.Size(88, 23)
@@ -341,7 +341,7 @@ Partial Class frmOptions
         '
         Me.cmbInterval2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbInterval2.FormattingEnabled = True
-        Me.cmbInterval2.Items.AddRange(New Object() {"5", "10", "15", "20", "25", "30", "35", "40", "45", "50", "55", "60", "1'15""", "1'30""", "1'45""", "2'", "2'15""", "2'30""", "2'45""", "3'", "3'15""", "3'30""", "3'45""", "5'", "5'15""", "5'30""", "5'45""", "5'"})
+        Me.cmbInterval2.Items.AddRange(New Object() {"5", "10", "15", "20", "25", "30", "35", "40", "45", "50", "55", "60", "1'15""", "1'30""", "1'45""", "2'", "2'15""", "2'30""", "2'45""", "3'", "3'15""", "3'30""", "3'45""", "4'", "4'15""", "4'30""", "4'45""", "5'"})
         Me.cmbInterval2.Location = New System.Drawing.Point(244, 83)
         Me.cmbInterval2.Name = "cmbInterval2"
         Me.cmbInterval2.Size = New System.Drawing.Size(88, 23)

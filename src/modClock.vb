@@ -216,13 +216,13 @@ Module modClock
         K = K + Len(Keyword) + 1
 
         ' check still inside buffer
-        If K >= Len(LocalBuffer) Then Exit Function
+        If K > Len(LocalBuffer) Then Exit Function
 
         ' find end of value
         I = InStr(K, LocalBuffer, vbCrLf, CompareMethod.Text)
         ' Nothing compares equal to 0 here, which InStr returns when no CRLF follows the value.
         If I = Nothing Then
-            I = Len(LocalBuffer)
+            I = Len(LocalBuffer) + 1
         End If
 
         ' check for reasonable answer (value shorter than 50 characters)
