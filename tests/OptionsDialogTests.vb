@@ -65,7 +65,7 @@ Public Class OptionsDialogTests
         Using Dialog As frmOptions = OpenDialog()
             Dialog.txtPathSound1.Text = frmOptions.GetPathFromFullFileName(Wave)
             Dialog.txtFileSound1.Text = frmOptions.FullFileNameToFileName(Wave)
-            Dialog.btnPlay1.PerformClick()
+            Assert.Contains(Wave & ": RIFF/WAVE file", StandardErrorOf(AddressOf Dialog.btnPlay1.PerformClick))
         End Using
     End Sub
 End Class
