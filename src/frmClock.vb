@@ -10,7 +10,6 @@ Public Class frmClock
     Private Sub frmClock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         modClock.LoadOptionsToVars()
         ApplyOptions()
-        CurrentMethod = OPT_METHOD
         If OPT_WINDOWSIZE = 2 Then
             Me.WindowState = FormWindowState.Maximized
         ElseIf OPT_WINDOWWIDTH > 0 And OPT_WINDOWHEIGHT > 0 Then
@@ -37,7 +36,6 @@ Public Class frmClock
         If FormUpdate Then
             FormUpdate = False
             ApplyOptions()
-            CurrentMethod = OPT_METHOD
             STATUS_ABORT = True
         End If
         If STATUS_ABORT Then
@@ -80,6 +78,7 @@ Public Class frmClock
     ' =========================================================================================
     Private Sub ApplyOptions()
         Me.BackColor = OPT_BACKCOLOR
+        CurrentMethod = OPT_METHOD
         FitToWindow()
     End Sub
 
