@@ -67,7 +67,7 @@ Public Class frmOptions
                 .InitialDirectory = "C:\Windows\Media\"
             End If
             .FileName = txtFileSound1.Text
-            .DefaultExt = "*.WAV"
+            .DefaultExt = "WAV"
             .Filter = ".wav files (*.wav|*.wav"
         End With
         ' Cancelling the file dialog clears both file and path, which removes that alert sound.
@@ -89,7 +89,7 @@ Public Class frmOptions
                 .InitialDirectory = "C:\Windows\Media\"
             End If
             .FileName = txtFileSound2.Text
-            .DefaultExt = "*.WAV"
+            .DefaultExt = "WAV"
             .Filter = ".wav files (*.wav|*.wav"
         End With
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then

@@ -229,13 +229,13 @@ Module modClock
         If K > 0 And I > 0 And (I - K) < 50 Then
             ' return answer
             ReadOneOption = Mid(LocalBuffer, K, I - K)
-            ' Values of 50 characters or more do not return here, so a longer sound path reads
-            ' back as "" and the current value stays.
+            ' Values of 50 characters or more do not return here; only a sound path (folder) may
+            ' be longer, up to 200 characters, below.
             Exit Function
         End If
 
         ' put special cases here (folder)
-        If InStr(LCase(Keyword), "Folder", CompareMethod.Text) > 0 And (K > 0 And I > 0 And ((I - K) < 200)) Then
+        If InStr(LCase(Keyword), "Path", CompareMethod.Text) > 0 And (K > 0 And I > 0 And ((I - K) < 200)) Then
             ReadOneOption = Mid(LocalBuffer, K, I - K)
             Exit Function
         End If

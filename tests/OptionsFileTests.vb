@@ -6,7 +6,7 @@ Public Class OptionsFileTests
     Public Sub SavedOptionsReadBackFromTheFile()
         OPT_METHOD = 3 : OPT_UPDOWN1 = 2 : OPT_REPETITIONS = 7
         OPT_BACKCOLOR = Color.White : OPT_FORECOLOR1 = Color.Blue
-        OPT_SOUNDPATH1 = "/tmp/" : OPT_SOUNDFILE1 = "ding.wav"
+        OPT_SOUNDPATH1 = "/tmp/" & New String("s"c, 50) & "/" : OPT_SOUNDFILE1 = "ding.wav"
         OPT_FONTNAME = "Arial" : OPT_FONTSTYLE = "Italic" : OPT_WINDOWWIDTH = 640
         modClock.SaveOptionsFromVars()
         Assert.Contains("Method=3" & vbCrLf, modClock.ReadAllOptions(OPTIONSFILENAME))
@@ -21,7 +21,7 @@ Public Class OptionsFileTests
         Assert.Equal(7, OPT_REPETITIONS)
         Assert.Equal(Color.White.ToArgb, OPT_BACKCOLOR.ToArgb)
         Assert.Equal(Color.Blue.ToArgb, OPT_FORECOLOR1.ToArgb)
-        Assert.Equal("/tmp/", OPT_SOUNDPATH1)
+        Assert.Equal("/tmp/" & New String("s"c, 50) & "/", OPT_SOUNDPATH1)
         Assert.Equal("ding.wav", OPT_SOUNDFILE1)
         Assert.Equal("Arial", OPT_FONTNAME)
         Assert.Equal("Italic", OPT_FONTSTYLE)
@@ -43,10 +43,11 @@ Public Class OptionsFileTests
 
     <Fact>
     Public Sub ReadOneOptionRules()
-        Dim Buffer As String = "Method=4" & vbCrLf & "SoundPath1=" & New String("a"c, 50) & vbCrLf & "FontName=Arial"
+        Dim Buffer As String = "Method=4" & vbCrLf & "SoundPath1=" & New String("a"c, 199) & vbCrLf & "SoundFile1=" & New String("b"c, 50) & vbCrLf & "FontName=Arial"
         Assert.Equal("4", modClock.ReadOneOption(Buffer, "method"))
         Assert.Equal("", modClock.ReadOneOption(Buffer, "UpDown1"))
-        Assert.Equal("", modClock.ReadOneOption(Buffer, "SoundPath1"))
+        Assert.Equal(New String("a"c, 199), modClock.ReadOneOption(Buffer, "SoundPath1"))
+        Assert.Equal("", modClock.ReadOneOption(Buffer, "SoundFile1"))
         Assert.Equal("Arial", modClock.ReadOneOption(Buffer, "FontName"))
         Assert.Equal("", modClock.ReadOneOption("FontName=", "FontName"))
     End Sub
