@@ -230,7 +230,7 @@ Module modClock
             ' return answer
             ReadOneOption = Mid(LocalBuffer, K, I - K)
             ' Values of 50 characters or more do not return here; only a sound path (folder) may
-            ' be longer, up to 200 characters, below.
+            ' be longer, under 200 characters, below.
             Exit Function
         End If
 
