@@ -40,7 +40,7 @@ Partial Class frmOptions
         Me.lblWindowSize = New System.Windows.Forms.Label()
         Me.rbWindowSize1 = New System.Windows.Forms.RadioButton()
         Me.rbWindowSize2 = New System.Windows.Forms.RadioButton()
-        Me.Label2 = New System.Windows.Forms.Label()
+        Me.lblForeColor = New System.Windows.Forms.Label()
         Me.btnForeColor2 = New System.Windows.Forms.Button()
         Me.txtFontName = New System.Windows.Forms.TextBox()
         Me.txtFontStyle = New System.Windows.Forms.TextBox()
@@ -55,7 +55,7 @@ Partial Class frmOptions
         Me.cmbInterval1 = New System.Windows.Forms.ComboBox()
         Me.cmbInterval2 = New System.Windows.Forms.ComboBox()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lblSounds = New System.Windows.Forms.Label()
         Me.txtFileSound1 = New System.Windows.Forms.TextBox()
         Me.btnSound1 = New System.Windows.Forms.Button()
         Me.btnSound2 = New System.Windows.Forms.Button()
@@ -227,14 +227,14 @@ Partial Class frmOptions
         Me.rbWindowSize2.Text = "Maximize at startup"
         Me.rbWindowSize2.UseVisualStyleBackColor = True
         '
-        'Label2
+        'lblForeColor
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(16, 196)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(61, 15)
-        Me.Label2.TabIndex = 34
-        Me.Label2.Text = "ForeColor"
+        Me.lblForeColor.AutoSize = True
+        Me.lblForeColor.Location = New System.Drawing.Point(16, 196)
+        Me.lblForeColor.Name = "lblForeColor"
+        Me.lblForeColor.Size = New System.Drawing.Size(61, 15)
+        Me.lblForeColor.TabIndex = 34
+        Me.lblForeColor.Text = "ForeColor"
         '
         'btnForeColor2
         '
@@ -347,14 +347,14 @@ Partial Class frmOptions
         Me.cmbInterval2.Size = New System.Drawing.Size(88, 23)
         Me.cmbInterval2.TabIndex = 4
         '
-        'Label1
+        'lblSounds
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(16, 232)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(49, 15)
-        Me.Label1.TabIndex = 35
-        Me.Label1.Text = "Sounds"
+        Me.lblSounds.AutoSize = True
+        Me.lblSounds.Location = New System.Drawing.Point(16, 232)
+        Me.lblSounds.Name = "lblSounds"
+        Me.lblSounds.Size = New System.Drawing.Size(49, 15)
+        Me.lblSounds.TabIndex = 35
+        Me.lblSounds.Text = "Sounds"
         '
         'txtFileSound1
         '
@@ -467,8 +467,8 @@ Partial Class frmOptions
         Me.Controls.Add(Me.cmbMethod)
         Me.Controls.Add(Me.lblWindowSize)
         Me.Controls.Add(Me.lblFont)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.lblSounds)
+        Me.Controls.Add(Me.lblForeColor)
         Me.Controls.Add(Me.lblBackColor)
         Me.Controls.Add(Me.lblInterval)
         Me.Controls.Add(Me.lblRepetitions)
@@ -508,7 +508,7 @@ Partial Class frmOptions
     Friend WithEvents lblWindowSize As System.Windows.Forms.Label
     Friend WithEvents rbWindowSize1 As System.Windows.Forms.RadioButton
     Friend WithEvents rbWindowSize2 As System.Windows.Forms.RadioButton
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblForeColor As System.Windows.Forms.Label
     Friend WithEvents btnForeColor2 As System.Windows.Forms.Button
     Friend WithEvents txtFontName As System.Windows.Forms.TextBox
     Friend WithEvents txtFontStyle As System.Windows.Forms.TextBox
@@ -523,7 +523,7 @@ Partial Class frmOptions
     Friend WithEvents cmbInterval1 As System.Windows.Forms.ComboBox
     Friend WithEvents cmbInterval2 As System.Windows.Forms.ComboBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblSounds As System.Windows.Forms.Label
     Friend WithEvents txtFileSound1 As System.Windows.Forms.TextBox
     Friend WithEvents btnSound1 As System.Windows.Forms.Button
     Friend WithEvents btnSound2 As System.Windows.Forms.Button

@@ -54,7 +54,7 @@ Public Class frmOptions
         End If
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFileSound1.TextChanged, txtFileSound2.TextChanged
+    Private Sub txtFileSound_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFileSound1.TextChanged, txtFileSound2.TextChanged
     End Sub
 
     Private Sub btnSound1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSound1.Click
