@@ -11,8 +11,8 @@ Public Class frmAbout
 
             ' These replace the designer placeholders "Version 2.0" and "Build yyy-MM-dd", so the
             ' shown version is set here.
-            lblProgramVersion.Text = "Version 4.0"
-            lblBuild.Text = "Build 2020-10-15"
+            lblProgramVersion.Text = "Version " & VERSION
+            lblBuild.Text = "Build " & BUILD
             lblWebsiteForDownload.Text = WebSiteURL()
 
             ToolTip1.SetToolTip(lblProgramVersion, "Show more info")

@@ -232,7 +232,7 @@ Public Class frmOptions
         DataToSave = DataToSave & "WindowLeft=" & txtWindowLeft.Text & vbNewLine
         DataToSave = DataToSave & "WindowHeight=" & txtWindowHeight.Text & vbNewLine
         DataToSave = DataToSave & "WindowWidth=" & txtWindowWidth.Text & vbNewLine
-        WriteAllOptions("options.ini", DataToSave)
+        WriteAllOptions(OPTIONSFILENAME, DataToSave)
     End Sub
     ' =========================================================================================
     ' Support Functions
